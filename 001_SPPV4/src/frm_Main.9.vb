@@ -1,0 +1,9 @@
+Partial Class frm_Main
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Any Sub without parameters matches this signature, so it can be wrapped and passed to
+    ''' Control.Invoke or BeginInvoke.
+    ''' </summary>
+    Private Delegate Sub DelegateSub()
+End Class

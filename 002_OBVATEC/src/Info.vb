@@ -1,0 +1,92 @@
+Imports System.IO.Ports
+Imports System.Reflection
+Imports System.Management
+
+
+''' <summary>
+''' Class for information about DLL and OS
+''' </summary>
+''' <remarks></remarks>
+Public Class Info
+
+    ''' <summary>
+    ''' Get version of DLL
+    ''' </summary>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    Public Shared Function Get_DLL_Version() As String
+        Dim Str_DLL_Version As String
+
+        ' Returns the version of this library's assembly, not the version of the host application.
+        Dim stAssName As AssemblyName = Assembly.GetExecutingAssembly.GetName
+        Str_DLL_Version = stAssName.Version.ToString
+
+        Return Str_DLL_Version
+    End Function
+
+    ''' <summary>
+    ''' Get Windows version
+    ''' </summary>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    Public Shared Function Get_Windows_Version() As String
+        Dim Str_Windows_Version As String
+        Dim objCI As New Microsoft.VisualBasic.Devices.ComputerInfo
+
+        Str_Windows_Version = objCI.OSFullName
+
+        Return Str_Windows_Version
+    End Function
+
+    ''' <summary>
+    ''' Get OS version
+    ''' </summary>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    Public Shared Function Get_OS_Version() As String
+        Dim Str_OS_Version As String
+        Dim objCI As New Microsoft.VisualBasic.Devices.ComputerInfo
+
+        Str_OS_Version = objCI.OSVersion
+
+        Return Str_OS_Version
+    End Function
+
+    ''' <summary>
+    ''' Get RAM of OS
+    ''' </summary>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    Public Shared Function Get_RAM() As String
+        Dim Str_RAM_Version As String
+        Dim objCI As New Microsoft.VisualBasic.Devices.ComputerInfo
+
+        ' Bytes divided by 2^30, rounded to whole GB, with ",00" appended as literal text.
+        ' Example: 12,884,901,888 bytes gives "12,00 GB".
+        Str_RAM_Version = (objCI.TotalPhysicalMemory / 1073741824).ToString("0") & ",00 GB"
+
+        Return Str_RAM_Version
+    End Function
+
+    ''' <summary>
+    ''' Get IP of OS
+    ''' </summary>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    Public Shared Function Get_IP() As String
+        Dim manObjSearch As New ManagementObjectSearcher("SELECT * FROM Win32_NetworkAdapterConfiguration WHERE IPEnabled = True")
+        Dim manObjReturn As ManagementObjectCollection = manObjSearch.Get()
+        Dim manObj As ManagementObject
+        Dim IPadress(1) As String
+
+        ' With several adapters the last one wins. With none, IPadress(0) stays Nothing and
+        ' Nothing is returned.
+        For Each manObj In manObjReturn
+            ' IPAddress is a string array per adapter. Only its first entry is returned.
+            IPadress = DirectCast(manObj.GetPropertyValue("IPAddress"), String())
+        Next
+
+        Return IPadress(0)
+    End Function
+
+End Class
