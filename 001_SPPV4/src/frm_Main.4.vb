@@ -576,6 +576,7 @@ Partial Public Class frm_Main
                 ' RW is forced to "001" here, so the field holds "001" once the sequence has
                 ' passed this step.
                 txt_RW_Dez_Out.Text = "001"
+                txt_P0_Dez_Out.Text = "000"
                 txt_P1_Dez_Out.Text = "000"
                 txt_P2_Dez_Out.Text = "000"
                 txt_P3_Dez_Out.Text = "000"

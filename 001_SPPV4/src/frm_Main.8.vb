@@ -19,8 +19,10 @@ Partial Public Class frm_Main
         Select Case cbo_RW_Digital.Text
             Case "Lesen"
                 txt_RW_Dez_Out.Text = "001"
+                int_Dig_RW = 1
             Case "Schreiben"
                 txt_RW_Dez_Out.Text = "000"
+                int_Dig_RW = 0
         End Select
 
         ' A port name not listed here keeps int_Dig_Port at its previous value.
@@ -51,8 +53,7 @@ Partial Public Class frm_Main
         txt_ADR_Dez_Out.Text = cbo_ADR.Text
         txt_SVR_Dez_Out.Text = cbo_SVR.Text
         txt_Art_Dez_Out.Text = "221"
-        ' This branch follows int_Dig_RW, not the combo text above. 0 sends the port value in P3,
-        ' 1 sends 000. Any other value leaves P0 and P3 unchanged.
+        ' int_Dig_RW follows the combo choice above. 0 sends the port value in P3, 1 sends 000.
         Select Case int_Dig_RW
             Case 0 'Daten schreiben
                 txt_P0_Dez_Out.Text = CStr(int_Dig_Port)
