@@ -58,6 +58,7 @@ namespace Portanzeige
         [DebuggerStepThrough()]
         private void InitializeComponent()
         {
+            components = new System.ComponentModel.Container();
             SuspendLayout();
             AutoScaleDimensions = new System.Drawing.SizeF(6.0f, 13.0f);
             AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font;
