@@ -52,7 +52,7 @@ Public Class ObvatecSystemTests
         Dim ordner = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
         Directory.CreateDirectory(ordner)
         Try
-            File.WriteAllText(Path.Combine(ordner, "start.sh"), "#!/bin/sh" & vbLf & "touch ""$1""" & vbLf)
+            File.WriteAllText(Path.Combine(ordner, "start.sh"), "#!/bin/sh" & vbLf & "[ -n ""$1"" ] && touch ""$1""" & vbLf)
             Process.Start("chmod", "+x " & Path.Combine(ordner, "start.sh")).WaitForExit()
             Assert.Equal(1, Extras.Check_File(ordner, "start.sh"))
             Assert.Equal(0, Extras.Check_File(ordner, "fehlt.sh"))
