@@ -44,15 +44,16 @@ Partial Public Class frm_Main
         If list_ComPorts.Length > 0 Then
             ' Ports below 10 get a space after "COM", so after the string sort they come before
             ' two-digit ports. For example, COM12, COM3 and COM1 become "COM12", "COM 3" and "COM
-            ' 1", which sort as "COM 1", "COM 3", "COM12".
+            ' 1", which sort as "COM 1", "COM 3", "COM12". Names that are not COMn, such as
+            ' "/dev/ttyS0" under Mono, are sorted and listed as they are.
             For li_count As Integer = 0 To list_ComPorts.Length - 1   ' Bei Konvergenten PCs sind die COM-Ports im Gerätemanager nicht linear durchnummeriert also COM1,2,3 sondern auch COM12
-                If CType(list_ComPorts(li_count).Substring(3), Integer) < 10 Then list_ComPorts(li_count) = "COM " & list_ComPorts(li_count).Substring(3)
+                If list_ComPorts(li_count).StartsWith("COM") AndAlso IsNumeric(list_ComPorts(li_count).Substring(3)) AndAlso CType(list_ComPorts(li_count).Substring(3), Integer) < 10 Then list_ComPorts(li_count) = "COM " & list_ComPorts(li_count).Substring(3)
             Next
             Array.Sort(list_ComPorts)
             ' This removes the padding space again, so the combo shows "COM1", "COM3", "COM12" in
             ' numeric order.
             For li_count As Integer = 0 To list_ComPorts.Length - 1
-                list_ComPorts(li_count) = "COM" & list_ComPorts(li_count).Substring(3).Trim
+                If list_ComPorts(li_count).StartsWith("COM") Then list_ComPorts(li_count) = "COM" & list_ComPorts(li_count).Substring(3).Trim
             Next
         End If
 

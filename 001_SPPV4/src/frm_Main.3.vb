@@ -9,11 +9,8 @@ Imports System.Net
 Partial Public Class frm_Main
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' str_MAC0 to str_MAC5 keep the last MAC bytes received, as hex text. dbl_Spannung is passed
-    ''' to ADC2Volt with each analog reading.
-    ''' </summary>
-    Private Property SP_COM As OBVATEC.Serial_Port
+    ' str_MAC0 to str_MAC5 keep the last MAC bytes received, as hex text. dbl_Spannung is passed
+    ' to ADC2Volt with each analog reading.
 
     ''' <summary>
     ''' Shows one board response whose type code is in txt_ART_Dez_In and whose parameters are in
