@@ -24,8 +24,9 @@ Public Class frm_MainJobsTests
     ' Job 4: the Dez fields become hex and back; with Protokoll both directions go to the two logs.
     <Fact>
     Public Sub Job04_Senden_WandeltUndProtokolliert()
-        Dim ordner = Path.Combine(SPP_V4.My.MyProject.Application.Info.DirectoryPath, "LOG")
         Using f = Starten()
+            ' Load read My.Application.Info first, so this is the program's own folder.
+            Dim ordner = Path.Combine(SPP_V4.My.MyProject.Application.Info.DirectoryPath, "LOG")
             f.chk_Prot.Checked = True
             f.txt_ADR_Dez_Out.Text = "41" : f.txt_SVR_Dez_Out.Text = "1" : f.txt_Art_Dez_Out.Text = "221"
             f.txt_P0_Dez_Out.Text = "1" : f.txt_P3_Dez_Out.Text = "5" : f.txt_RW_Dez_Out.Text = "0"
