@@ -21,7 +21,7 @@ Public Class frm_Hilfe
         '
         Me.lbl_Hilfe.Location = New System.Drawing.Point(12, 12)
         Me.lbl_Hilfe.Name = "lbl_Hilfe"
-        Me.lbl_Hilfe.Size = New System.Drawing.Size(516, 290)
+        Me.lbl_Hilfe.Size = New System.Drawing.Size(516, 240)
         Me.lbl_Hilfe.Text = "COM-Port, Baudrate, Datenbits, Parität und Stoppbits wählen und den Port mit ""COM-Port öffnen"" öffnen." & vbNewLine &
             "Die Statuszeile zeigt die Einstellungen. ""Ausgang"" zeigt den gesendeten, ""Eingang"" den empfangenen Rahmen." & vbNewLine & vbNewLine &
             "Status: Platine abfragen (MC-Check), Adresse, Baudrate und I2C-Speed setzen, Reset." & vbNewLine &
@@ -38,7 +38,7 @@ Public Class frm_Hilfe
         'cmd_OK
         '
         Me.cmd_OK.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.cmd_OK.Location = New System.Drawing.Point(453, 310)
+        Me.cmd_OK.Location = New System.Drawing.Point(453, 260)
         Me.cmd_OK.Name = "cmd_OK"
         Me.cmd_OK.Size = New System.Drawing.Size(75, 25)
         Me.cmd_OK.TabIndex = 0
@@ -47,7 +47,7 @@ Public Class frm_Hilfe
         'frm_Hilfe
         '
         Me.AcceptButton = Me.cmd_OK
-        Me.ClientSize = New System.Drawing.Size(540, 347)
+        Me.ClientSize = New System.Drawing.Size(540, 297)
         Me.Controls.Add(Me.lbl_Hilfe)
         Me.Controls.Add(Me.cmd_OK)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
