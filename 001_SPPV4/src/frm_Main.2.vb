@@ -115,7 +115,7 @@ Partial Public Class frm_Main
                 If IsNumeric(str_Argument) Then
                     cbo_ADR.Text = str_Argument
                 Else
-                    cbo_COM.SelectedIndex = 0
+                    cbo_ADR.SelectedIndex = 0
                 End If
             End If
 
