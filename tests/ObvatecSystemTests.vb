@@ -35,6 +35,7 @@ Public Class ObvatecSystemTests
         Assert.Equal(24, Extras.Check_Alter(New Date(1990, 6, 15), New Date(2014, 6, 15)))
         Assert.Equal(23, Extras.Check_Alter(New Date(1990, 6, 15), New Date(2014, 6, 14)))
         Assert.Equal("Groesse aepfel", Extras.Check_Umlaute("Größe Äpfel"))
+        Assert.Equal("Strasse", Extras.Check_Umlaute("Strasse"))
         Assert.Equal(1, Extras.Check_Mail("max.muster@example.com"))
         Assert.Equal(0, Extras.Check_Mail("max.muster@example"))
         Assert.Equal(0, Extras.Check_Mail("max@example.museum"))

@@ -36,8 +36,9 @@ Public Class Extras
     ''' <param name="str_String">String to check</param>
     Public Shared Function Check_Umlaute(ByVal str_String As String) As String
         ' CompareMethod.Text matches case-insensitively, so "Ä" also becomes lowercase "ae". Start
-        ' 1 and count -1 replace every occurrence.
-        str_String = Replace(str_String, "ß", "ss", 1, -1, CompareMethod.Text)
+        ' 1 and count -1 replace every occurrence. "ß" is compared exactly (Binary): by text it
+        ' also matches "ss", which would then grow to "sss".
+        str_String = Replace(str_String, "ß", "ss", 1, -1, CompareMethod.Binary)
         str_String = Replace(str_String, "ä", "ae", 1, -1, CompareMethod.Text)
         str_String = Replace(str_String, "ö", "oe", 1, -1, CompareMethod.Text)
         str_String = Replace(str_String, "ü", "ue", 1, -1, CompareMethod.Text)
