@@ -20,4 +20,21 @@ Public Class frm_MainStartTests
         End Using
     End Sub
 
+    ' Job 30 on the main window: all four LED digits of both segment displays lie inside the
+    ' display, so the ones digit is not cut off.
+    <Fact>
+    Public Sub Load_SegmentDisplaysShowAllFourDigits()
+        Using f As New SPP_V4.frm_Main()
+            f.Show()
+            Application.DoEvents()
+            For Each anzeige In {f.Segmentanzeige_Digital, f.Segmentanzeige_Analog}
+                Assert.Equal(4, anzeige.Controls.Count)
+                For Each led As Control In anzeige.Controls
+                    Assert.True(anzeige.ClientRectangle.Contains(led.Bounds), anzeige.Name & "." & led.Name & " " & led.Bounds.ToString() & " outside " & anzeige.ClientRectangle.ToString())
+                Next
+            Next
+            f.Close()
+        End Using
+    End Sub
+
 End Class

@@ -2038,7 +2038,6 @@ Partial Class frm_Main
         '
         Me.Segmentanzeige_Digital.Location = New System.Drawing.Point(300, 200)
         Me.Segmentanzeige_Digital.Name = "Segmentanzeige_Digital"
-        Me.Segmentanzeige_Digital.Size = New System.Drawing.Size(162, 56)
         Me.Segmentanzeige_Digital.TabIndex = 16
         '
         'lbl_Analog_Kanal
@@ -2150,7 +2149,6 @@ Partial Class frm_Main
         '
         Me.Segmentanzeige_Analog.Location = New System.Drawing.Point(460, 36)
         Me.Segmentanzeige_Analog.Name = "Segmentanzeige_Analog"
-        Me.Segmentanzeige_Analog.Size = New System.Drawing.Size(162, 56)
         Me.Segmentanzeige_Analog.TabIndex = 14
         '
         'lbl_RTC_Typ
