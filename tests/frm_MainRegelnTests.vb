@@ -128,6 +128,19 @@ Public Class frm_MainRegelnTests
         File.Delete(datei)
     End Sub
 
+    ' Job 12: a load cancelled while the port byte boxes are still empty joins them as 0.
+    <Fact>
+    Public Sub Netzwerk_LadenAbgebrochenMitLeerenPortfeldern()
+        Using f = Starten()
+            Dim gesehen As New List(Of String)
+            Using DialogBedienen(Nothing, gesehen)
+                Klick(f.cmd_Laden)
+            End Using
+            Assert.Equal(1, gesehen.Count)
+            Assert.Equal({"", "", "0"}, {f.txt_Port_High.Text, f.txt_Port_Low.Text, f.txt_Port.Text})
+        End Using
+    End Sub
+
     ' Job 8: the Digital menu switches to writing and toggles the outputs; all eight on make the
     ' mask 255 and the all-button green, one off takes its weight out and turns it red.
     <Fact>

@@ -66,6 +66,8 @@ Partial Class frm_Main
     Friend WithEvents cmd_Set_Baudrate As System.Windows.Forms.Button
     Friend WithEvents lbl_Baudrate As System.Windows.Forms.Label
     Friend WithEvents cbo_Set_Adresse As System.Windows.Forms.ComboBox
+    Friend WithEvents cbo_Set_Baudrate As System.Windows.Forms.ComboBox
+    Friend WithEvents cbo_I2C_Speed As System.Windows.Forms.ComboBox
     Friend WithEvents cmd_Set_Adresse As System.Windows.Forms.Button
     Friend WithEvents lbl_RTC_Baustein As System.Windows.Forms.Label
     Friend WithEvents lbl_Temperatur_Sensor As System.Windows.Forms.Label

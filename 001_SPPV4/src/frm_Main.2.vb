@@ -87,7 +87,7 @@ Partial Public Class frm_Main
                 ' Anything else falls back to the first port in the list.
                 If IsNumeric(str_Argument) Then
                     cbo_COM.Text = "COM" & str_Argument
-                Else
+                ElseIf cbo_COM.Items.Count > 0 Then
                     cbo_COM.SelectedIndex = 0
                 End If
             End If

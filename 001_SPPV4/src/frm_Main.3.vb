@@ -352,8 +352,9 @@ Partial Public Class frm_Main
 
     Private Sub cmd_Port_Umrechen_Click(sender As Object, e As EventArgs) Handles cmd_Port_Umrechen.Click
         ' The high byte is shifted left by 8 and added to the low byte. For example, High 31 and
-        ' Low 144 give 31 * 256 + 144 = 8080. Both boxes must hold numeric text for CInt.
-        txt_Port.Text = (CInt(txt_Port_High.Text) << 8) + CInt(txt_Port_Low.Text)
+        ' Low 144 give 31 * 256 + 144 = 8080. An empty box, as before any read or load, counts
+        ' as 0.
+        txt_Port.Text = (CInt(Val(txt_Port_High.Text)) << 8) + CInt(Val(txt_Port_Low.Text))
     End Sub
 
 End Class

@@ -52,7 +52,8 @@ Partial Public Class frm_Main
     End Sub
 
     ''' <summary>
-    ''' Art 41, with parameters filled the same way as the address command and RW 0.
+    ''' Art 41 and RW 0. P0 carries the new baud rate as the board's code, 0 to 3 for 9600 to
+    ''' 115200, the position in cbo_Set_Baudrate.
     ''' </summary>
     Private Sub cmd_Set_Baudrate_Click(sender As Object, e As EventArgs) Handles cmd_Set_Baudrate.Click
         If SP_COM.COM_PORT_Check() = 1 Then
@@ -61,7 +62,7 @@ Partial Public Class frm_Main
             txt_ADR_Dez_Out.Text = cbo_ADR.Text
             txt_SVR_Dez_Out.Text = cbo_SVR.Text
             txt_Art_Dez_Out.Text = "41"
-            txt_P0_Dez_Out.Text = cbo_Set_Adresse.Text
+            txt_P0_Dez_Out.Text = cbo_Set_Baudrate.SelectedIndex
             txt_P1_Dez_Out.Text = "0"
             txt_P2_Dez_Out.Text = "0"
             txt_P3_Dez_Out.Text = "0"
@@ -75,7 +76,8 @@ Partial Public Class frm_Main
     End Sub
 
     ''' <summary>
-    ''' Art 42, with parameters filled the same way as the address command and RW 0.
+    ''' Art 42 and RW 0. P0 carries the new bus speed as the board's code, kHz / 100: 1 for
+    ''' 100 KHz, 4 for 400 KHz.
     ''' </summary>
     Private Sub cmd_I2C_Speed_Click(sender As Object, e As EventArgs) Handles cmd_I2C_Speed.Click
         If SP_COM.COM_PORT_Check() = 1 Then
@@ -85,7 +87,7 @@ Partial Public Class frm_Main
             txt_SVR_Dez_Out.Text = cbo_SVR.Text
             txt_Art_Dez_Out.Text = "42"
 
-            txt_P0_Dez_Out.Text = cbo_Set_Adresse.Text
+            txt_P0_Dez_Out.Text = Val(cbo_I2C_Speed.Text) / 100
             txt_P1_Dez_Out.Text = "0"
             txt_P2_Dez_Out.Text = "0"
             txt_P3_Dez_Out.Text = "0"

@@ -201,6 +201,8 @@ Partial Class frm_Main
         Me.lbl_RTC_Baustein = New System.Windows.Forms.Label()
         Me.lbl_Temperatur_Sensor = New System.Windows.Forms.Label()
         Me.cbo_Set_Adresse = New System.Windows.Forms.ComboBox()
+        Me.cbo_Set_Baudrate = New System.Windows.Forms.ComboBox()
+        Me.cbo_I2C_Speed = New System.Windows.Forms.ComboBox()
         Me.cmd_Set_Adresse = New System.Windows.Forms.Button()
         Me.cmd_Set_Baudrate = New System.Windows.Forms.Button()
         Me.cmd_I2C_Speed = New System.Windows.Forms.Button()
@@ -1597,7 +1599,9 @@ Partial Class frm_Main
         Me.tp_Status.Controls.Add(Me.lbl_Temperatur_Sensor)
         Me.tp_Status.Controls.Add(Me.cbo_Set_Adresse)
         Me.tp_Status.Controls.Add(Me.cmd_Set_Adresse)
+        Me.tp_Status.Controls.Add(Me.cbo_Set_Baudrate)
         Me.tp_Status.Controls.Add(Me.cmd_Set_Baudrate)
+        Me.tp_Status.Controls.Add(Me.cbo_I2C_Speed)
         Me.tp_Status.Controls.Add(Me.cmd_I2C_Speed)
         Me.tp_Status.Controls.Add(Me.cmd_Reset)
         Me.tp_Status.Location = New System.Drawing.Point(4, 22)
@@ -1873,6 +1877,15 @@ Partial Class frm_Main
         Me.cmd_Set_Adresse.TabIndex = 16
         Me.cmd_Set_Adresse.Text = "Adresse setzen"
         '
+        'cbo_Set_Baudrate
+        '
+        Me.cbo_Set_Baudrate.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_Set_Baudrate.Items.AddRange(New Object() {"9600", "19200", "57600", "115200"})
+        Me.cbo_Set_Baudrate.Location = New System.Drawing.Point(450, 82)
+        Me.cbo_Set_Baudrate.Name = "cbo_Set_Baudrate"
+        Me.cbo_Set_Baudrate.SelectedIndex = 0
+        Me.cbo_Set_Baudrate.Size = New System.Drawing.Size(100, 21)
+        '
         'cmd_Set_Baudrate
         '
         Me.cmd_Set_Baudrate.Enabled = False
@@ -1881,6 +1894,15 @@ Partial Class frm_Main
         Me.cmd_Set_Baudrate.Size = New System.Drawing.Size(140, 25)
         Me.cmd_Set_Baudrate.TabIndex = 17
         Me.cmd_Set_Baudrate.Text = "Baudrate setzen"
+        '
+        'cbo_I2C_Speed
+        '
+        Me.cbo_I2C_Speed.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbo_I2C_Speed.Items.AddRange(New Object() {"100 KHz", "400 KHz"})
+        Me.cbo_I2C_Speed.Location = New System.Drawing.Point(450, 114)
+        Me.cbo_I2C_Speed.Name = "cbo_I2C_Speed"
+        Me.cbo_I2C_Speed.SelectedIndex = 0
+        Me.cbo_I2C_Speed.Size = New System.Drawing.Size(100, 21)
         '
         'cmd_I2C_Speed
         '
