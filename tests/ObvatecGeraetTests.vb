@@ -126,7 +126,7 @@ Public Class ObvatecGeraetTests
         Assert.Equal(gut, SPP3.SPP3_Check_Daten(rohdaten.Replace("~", ChrW(3) & vbLf & vbCr)))
     End Sub
 
-    ' Job 28: TQS3_Sensor_Read sends "S" and "*B<adr>TR" CR, returns the reply; the parsers take address and temperature.
+    ' Job 28: TQS3_Sensor_Read sends "S" and "*B<adr>TR" CR, returns the reply and closes its socket; the parsers take address and temperature.
     <Theory>
     <InlineData("3", "*B3T+21.50C", True)>
     <InlineData("a", "*BAT-03.25C", True)>
@@ -136,9 +136,12 @@ Public Class ObvatecGeraetTests
         listener.Start()
         Try
             Dim port = CType(listener.LocalEndpoint, IPEndPoint).Port
+            GC.Collect() : GC.WaitForPendingFinalizers()
+            Dim offen = IO.Directory.GetFiles("/proc/self/fd").Length
             Dim gegenstelle = Geraet(listener, 7, antwort & vbCr)
             Dim ergebnis = TQS3.TQS3_Sensor_Read("127.0.0.1", CStr(port), adresse)
             Assert.Equal("S*B" & adresse.ToUpper() & "TR" & vbCr, gegenstelle.Result)
+            Assert.Equal(offen, IO.Directory.GetFiles("/proc/self/fd").Length)
             If Not gut Then
                 Assert.Equal("Error", ergebnis)
                 Return
@@ -166,6 +169,18 @@ Public Class ObvatecGeraetTests
     <Fact>
     Public Sub Serial_Port_Geschlossen()
         Assert.Equal(0, New Serial_Port().COM_PORT_Check())
+    End Sub
+
+    ' Job 29: make_crc_8bit chains an MSB-first CRC-8 (polynomial 1Dh) and returns at once, with no
+    ' message box. It runs on a thread of its own, so a box would fail the test instead of hanging it.
+    <Fact>
+    Public Sub Serial_Port_Crc8()
+        Dim port As New Serial_Port()
+        Dim crc As New List(Of Byte)
+        Dim rechner As New Threading.Thread(Sub() crc.AddRange({port.make_crc_8bit(0, &H1), port.make_crc_8bit(0, &H80), port.make_crc_8bit(&H26, &H1)})) With {.IsBackground = True}
+        rechner.Start()
+        Assert.True(rechner.Join(5000), "make_crc_8bit did not return")
+        Assert.Equal(New Byte() {&H1D, &H26, &HD4}, crc)
     End Sub
 
 End Class

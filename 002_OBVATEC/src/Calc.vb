@@ -7,7 +7,7 @@ Public Class Calc
     ''' <param name="int_Zahl">Zahl die geprüft werden soll </param>
     Public Shared Function Check_Prime(int_Zahl As Integer) As Integer
         Dim vergl As Integer
-        If int_Zahl = 0 Or int_Zahl = 1 Then
+        If int_Zahl < 2 Then
             Check_Prime = 0       'Falsche Zahl 
         Else
             vergl = Math.Sqrt(int_Zahl)

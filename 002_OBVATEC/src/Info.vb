@@ -84,7 +84,10 @@ Public Class Info
         For Each manObj In manObjReturn
             ' IPAddress is a string array per adapter. Only its first entry is returned.
             IPadress = DirectCast(manObj.GetPropertyValue("IPAddress"), String())
+            manObj.Dispose()
         Next
+        manObjReturn.Dispose()
+        manObjSearch.Dispose()
 
         Return IPadress(0)
     End Function

@@ -85,6 +85,7 @@ Public Class SPP3
             clientSocket.Connect(remoteEndPoint)
         Catch ert As SocketException
             MsgBox("Der Server " & PIPAddress & ":" & PPort & " ist nicht erreichbar. " & vbCrLf & "Der Vorgang wird abgebrochen.", MsgBoxStyle.Critical, "Fehler Netzwerkverbindung")
+            clientSocket.Close()
             Return "Error"
         End Try
 
@@ -100,10 +101,10 @@ Public Class SPP3
                 Dim incomingMessage As String
 
                 ' A 12-char reply fits in one read. The loop repeats only when a read fills all
-                ' 256 bytes.
+                ' 256 bytes, and each read is added to the ones before.
+                incomingMessage = ""
                 Do
                     read = clientSocket.Receive(receive, receive.Length, SocketFlags.None)
-                    incomingMessage = ""
                     incomingMessage = incomingMessage & System.Text.Encoding.Default.GetString(receive, 0, read)
 
                 Loop While read = 256
@@ -114,6 +115,8 @@ Public Class SPP3
         Catch ex As Exception
             MsgBox("Der Server " & PIPAddress & ":" & PPort & " ist nicht erreichbar. " & vbCrLf & "Der Vorgang wird abgebrochen.", MsgBoxStyle.Critical, "Fehler Netzwerkverbindung")
             Return "Error"
+        Finally
+            clientSocket.Close()
         End Try
 
         ' A reply that fails the format check returns the same "Error" as a network failure.

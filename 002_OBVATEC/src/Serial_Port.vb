@@ -157,6 +157,9 @@ Public Class Serial_Port
             ' Send data to the serial port
             SP_COM.ReceivedBytesThreshold = 1
             SP_COM.DiscardNull = True
+            ' Output not yet sent from earlier traffic is dropped before the line goes out, never
+            ' the line itself.
+            SP_COM.DiscardOutBuffer()
             ' WriteLine appends SerialPort.NewLine, which is a line feed unless changed, and
             ' encodes the text with the Encoding set in COM_PORT_Open.
             SP_COM.WriteLine(str_TX)
@@ -164,7 +167,6 @@ Public Class Serial_Port
             ' Input still buffered from earlier traffic is dropped here, so the next DataReceived
             ' starts after this point.
             SP_COM.DiscardInBuffer()
-            SP_COM.DiscardOutBuffer()
         End If
     End Sub
 
@@ -186,11 +188,12 @@ Public Class Serial_Port
             RaiseEvent DataReceived(Me, Str_RX)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Fehler beim Empfangen der Daten!")
+            ' Only after a failed read are both buffers dropped. Bytes that arrive while the
+            ' DataReceived handlers run stay for the next event.
+            SP_COM.DiscardInBuffer()
+            SP_COM.DiscardOutBuffer()
         End Try
         Str_Temp_Buff = Nothing
-        ' Bytes that arrive while the DataReceived handlers are running are dropped here.
-        SP_COM.DiscardInBuffer()
-        SP_COM.DiscardOutBuffer()
     End Sub
 
     ''' <summary>
@@ -276,6 +279,7 @@ Public Class Serial_Port
             ' Send data to the serial port
             SP_COM.ReceivedBytesThreshold = 39
             SP_COM.DiscardNull = True
+            SP_COM.DiscardOutBuffer()
             ' Fields are joined with ":", so no field may contain a colon. Example: 13
             ' one-character fields give 25 characters, then vbCr and the NewLine from WriteLine.
             SP_COM.WriteLine(
@@ -290,7 +294,6 @@ Public Class Serial_Port
 
 
             SP_COM.DiscardInBuffer()
-            SP_COM.DiscardOutBuffer()
         End If
     End Sub
 
@@ -457,6 +460,7 @@ Public Class Serial_Port
         If SP_COM.IsOpen = True Then
             SP_COM.ReceivedBytesThreshold = 1
             SP_COM.DiscardNull = False
+            SP_COM.DiscardOutBuffer()
             ' Each Write call sends a single character, so the order of the calls is the order on
             ' the wire.
             SP_COM.Write(Chr(PHG_DLE))
@@ -471,7 +475,6 @@ Public Class Serial_Port
             SP_COM.Write(Chr(PHG_DLE))
             SP_COM.Write(Chr(PHG_ACK))
             SP_COM.DiscardInBuffer()
-            SP_COM.DiscardOutBuffer()
         End If
     End Sub
 
@@ -509,7 +512,7 @@ Public Class Serial_Port
             temp_daten = temp_daten << 1
         Next i
         'Neuen CRC-Wert zurückgeben
-        MsgBox(crc_alt)
+        Diagnostics.Debug.Print(crc_alt)
         Return (crc_alt)
     End Function
 
@@ -526,6 +529,7 @@ Public Class Serial_Port
         If SP_COM.IsOpen = True Then
             SP_COM.ReceivedBytesThreshold = 1
             SP_COM.DiscardNull = False
+            SP_COM.DiscardOutBuffer()
             ' The command is "O", then output number, state, time and CR as single characters. The
             ' state goes out as byte 0 or 1, not as the digit "0" or "1".
             SP_COM.Write("O")
@@ -534,7 +538,6 @@ Public Class Serial_Port
             SP_COM.Write(Chr(byte_Time))
             SP_COM.Write(Chr(PHG_CR))
             SP_COM.DiscardInBuffer()
-            SP_COM.DiscardOutBuffer()
         End If
     End Sub
 

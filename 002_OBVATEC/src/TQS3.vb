@@ -80,6 +80,7 @@ Public Class TQS3
             sender.Connect(remoteEP)
         Catch ex As SocketException
             MsgBox("Der Server " & PIPAddress & ":" & PPort & " ist nicht erreichbar. " & vbCrLf & "Der Vorgang wird abgebrochen.", 16, "Fehler Netzwerkverbindung")
+            sender.Close()
             Return "Error"
         End Try
 
@@ -97,9 +98,9 @@ Public Class TQS3
 
                 Dim bytes As Integer
                 Dim response1 As String
+                response1 = ""
                 Do
                     bytes = sender.Receive(response, response.Length, SocketFlags.None)
-                    response1 = ""
                     response1 += Encoding.Default.GetString(response, 0, bytes)
                 Loop While bytes = 256
 
@@ -112,6 +113,8 @@ Public Class TQS3
         Catch ex As Exception
             MsgBox("Der Server " & PIPAddress & ":" & PPort & " ist nicht erreichbar. " & vbCrLf & "Der Vorgang wird abgebrochen.", 16, "Fehler Netzwerkverbindung")
             Return "Error"
+        Finally
+            sender.Close()
         End Try
 
         'Wiedergabe Ergebnis wenn der String PLausibel :-) 
