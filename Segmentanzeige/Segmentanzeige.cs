@@ -38,23 +38,15 @@ namespace Segmentanzeige
         /// </summary>
         private void tmr_Impuls_Tick(object sender, System.EventArgs e)
         {
-            int W;   
-            W = (int)(int_Value / 1000.0);
-            LED_Tausend.SetNumber(W);
-            int X;
-            int Y;
-            int Z;
+            int int_Rest;
+            LED_Tausend.SetNumber(int_Value / 1000);
             // The remainder keeps only the lower three places, so the hundreds digit stays within
             // 0 to 9 even when the thousands part is large.
-            W = (int)(int_Value % 1000);
-            X = (int)(W / 100.0);
-            LED_Hundert.SetNumber(X);
-            W = (int)(W % 100);
-            Y = (int)(W / 10.0);
-            LED_Zehner.SetNumber(Y);
-            W = (int)(W % 10);
-            Z = W;
-            LED_Einer.SetNumber(Z);
+            int_Rest = int_Value % 1000;
+            LED_Hundert.SetNumber(int_Rest / 100);
+            int_Rest = int_Rest % 100;
+            LED_Zehner.SetNumber(int_Rest / 10);
+            LED_Einer.SetNumber(int_Rest % 10);
         }
 
         [DebuggerNonUserCode()]
