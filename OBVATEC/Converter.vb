@@ -26,8 +26,6 @@ Public Class Converter
         End If
         If bl_PRE Then
             str_Return = "0x" & str_Return
-        Else
-            str_Return = str_Return
         End If
         Return str_Return
 
@@ -88,13 +86,11 @@ Public Class Converter
     ''' <returns>String in Binary</returns>
     Public Shared Function Hex2Bin(ByVal str_Hex As String, ByVal int_Stellen As Integer) As String
 
-        Dim str_Return As String = Nothing
         Dim str_DEZ As String = Nothing
         ' int_Stellen also pads the decimal step. The leading zeros do not change the value, so
         ' "0xA", 8 goes "00000010" to 10 to "00001010". The value must fit an Integer for Dez2Bin.
         str_DEZ = Hex2Dez(str_Hex, int_Stellen)
-        str_Return = Dez2Bin(str_DEZ, int_Stellen)
-        Return str_Return
+        Return Dez2Bin(str_DEZ, int_Stellen)
 
     End Function
 
@@ -133,12 +129,10 @@ Public Class Converter
     ''' <returns>String in Hex</returns>
     Public Shared Function Bin2Hex(ByVal str_Bin As String, ByVal int_Stellen As Integer) As String
 
-        Dim str_Return As String = Nothing
         Dim str_DEZ As String = Nothing
         ' int_Stellen pads both the decimal step and the hex result.
         str_DEZ = Bin2Dez(str_Bin, int_Stellen)
-        str_Return = Dez2Hex(str_DEZ, int_Stellen, False)
-        Return str_Return
+        Return Dez2Hex(str_DEZ, int_Stellen, False)
 
 
     End Function
@@ -170,7 +164,6 @@ Public Class Converter
     ''' <returns>String in Volt</returns>
     Public Shared Function ADC2Volt(ByVal int_Wert As Integer, ByVal int_Bereich As Integer, ByVal dbl_Spannung As Double) As String
 
-        Dim str_Return As String = Nothing
         ' Only exact references 2.5, 3.3 and 5 are scaled. Any other value is formatted unscaled.
         ' 512 of 1024 at 5 gives "2.50 Volt".
         Select Case dbl_Spannung
@@ -181,8 +174,7 @@ Public Class Converter
             Case 5
                 dbl_Spannung = dbl_Spannung / int_Bereich * int_Wert
         End Select
-        str_Return = dbl_Spannung.ToString("0.00") + " Volt"
-        Return str_Return
+        Return dbl_Spannung.ToString("0.00") + " Volt"
 
     End Function
 
@@ -223,8 +215,6 @@ Public Class Converter
             If int_Return = -1 Then
                 int_Return = 1
             End If
-
-            int_Return = int_Return
         End If
 
 
@@ -247,7 +237,6 @@ Public Class Converter
             If int_Return = -1 Then
                 int_Return = 1
             End If
-            int_Return = int_Return
         End If
 
         Return int_Return
@@ -276,7 +265,7 @@ Public Class Converter
     Public Shared Function Reverse_Byte(ByVal str_String As String) As String
 
         Dim str_Return As String = Nothing
-        Dim str_True As String = Nothing
+        Dim str_Reversed As String = Nothing
         Select Case Number_Even(str_String.Length)
             Case 0
                 Return 3
@@ -287,12 +276,12 @@ Public Class Converter
                 Next
                 ' The trailing space gives an empty last element. After reversing it comes first
                 ' and adds nothing to the join.
-                Dim x() As String = str_Return.Split(" "c)
-                Array.Reverse(x)
-                str_True = String.Join("", x)
+                Dim arr_Bytes() As String = str_Return.Split(" "c)
+                Array.Reverse(arr_Bytes)
+                str_Reversed = String.Join("", arr_Bytes)
             Case 2
                 Return 2
         End Select
-        Return str_True
+        Return str_Reversed
     End Function
 End Class

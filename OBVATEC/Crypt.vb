@@ -28,9 +28,7 @@ Public Class Crypt
         Dim tmp() As Byte
         tmp = mem.ToArray
 
-        Dim strEncrypName As String
-        strEncrypName = Convert.ToBase64String(tmp)
-        str_Inhalt = strEncrypName
+        str_Inhalt = Convert.ToBase64String(tmp)
 
         crStream.Close()
         rijndel.Clear()
@@ -49,10 +47,8 @@ Public Class Crypt
         aesKey = md5.ComputeHash(Encoding.UTF8.GetBytes(str_Key))
         md5.Clear()
 
-        Dim strEncrypName As String
-        strEncrypName = str_Inhalt
         Dim tmp() As Byte
-        tmp = Convert.FromBase64String(strEncrypName)
+        tmp = Convert.FromBase64String(str_Inhalt)
 
         Dim mem As New MemoryStream(tmp)
         Dim IV(15) As Byte

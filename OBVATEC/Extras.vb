@@ -42,9 +42,7 @@ Public Class Extras
         str_String = Replace(str_String, "ä", "ae", 1, -1, CompareMethod.Text)
         str_String = Replace(str_String, "ö", "oe", 1, -1, CompareMethod.Text)
         str_String = Replace(str_String, "ü", "ue", 1, -1, CompareMethod.Text)
-        Dim str_Temp As String = str_String
-        str_Temp = str_String
-        Return str_Temp
+        Return str_String
     End Function
 
     ''' <summary>
@@ -139,23 +137,23 @@ Public Class Extras
         ' Administrator. The codes equal the numeric WindowsBuiltInRole values.
         Dim adminChecker As New WindowsPrincipal(WindowsIdentity.GetCurrent())
         If adminChecker.IsInRole(WindowsBuiltInRole.Administrator) Then
-            Return WindowsBuiltInRole.Administrator.ToString & " - Code: " & 544
+            Return WindowsBuiltInRole.Administrator.ToString & " - Code: " & CInt(WindowsBuiltInRole.Administrator)
         ElseIf adminChecker.IsInRole(WindowsBuiltInRole.AccountOperator) Then
-            Return WindowsBuiltInRole.AccountOperator.ToString & " - Code: " & 548
+            Return WindowsBuiltInRole.AccountOperator.ToString & " - Code: " & CInt(WindowsBuiltInRole.AccountOperator)
         ElseIf adminChecker.IsInRole(WindowsBuiltInRole.BackupOperator) Then
-            Return WindowsBuiltInRole.BackupOperator.ToString & " - Code: " & 551
+            Return WindowsBuiltInRole.BackupOperator.ToString & " - Code: " & CInt(WindowsBuiltInRole.BackupOperator)
         ElseIf adminChecker.IsInRole(WindowsBuiltInRole.Guest) Then
-            Return WindowsBuiltInRole.Guest.ToString & " - Code: " & 546
+            Return WindowsBuiltInRole.Guest.ToString & " - Code: " & CInt(WindowsBuiltInRole.Guest)
         ElseIf adminChecker.IsInRole(WindowsBuiltInRole.PowerUser) Then
-            Return WindowsBuiltInRole.PowerUser.ToString & " - Code: " & 547
+            Return WindowsBuiltInRole.PowerUser.ToString & " - Code: " & CInt(WindowsBuiltInRole.PowerUser)
         ElseIf adminChecker.IsInRole(WindowsBuiltInRole.PrintOperator) Then
-            Return WindowsBuiltInRole.PrintOperator.ToString & " - Code: " & 550
+            Return WindowsBuiltInRole.PrintOperator.ToString & " - Code: " & CInt(WindowsBuiltInRole.PrintOperator)
         ElseIf adminChecker.IsInRole(WindowsBuiltInRole.Replicator) Then
-            Return WindowsBuiltInRole.Replicator.ToString & " - Code: " & 552
+            Return WindowsBuiltInRole.Replicator.ToString & " - Code: " & CInt(WindowsBuiltInRole.Replicator)
         ElseIf adminChecker.IsInRole(WindowsBuiltInRole.SystemOperator) Then
-            Return WindowsBuiltInRole.SystemOperator.ToString & " - Code: " & 549
+            Return WindowsBuiltInRole.SystemOperator.ToString & " - Code: " & CInt(WindowsBuiltInRole.SystemOperator)
         ElseIf adminChecker.IsInRole(WindowsBuiltInRole.User) Then
-            Return WindowsBuiltInRole.User.ToString & " - Code: " & 545
+            Return WindowsBuiltInRole.User.ToString & " - Code: " & CInt(WindowsBuiltInRole.User)
         Else
             ' Reached only when the account matches none of the nine roles.
             Return "Error!"

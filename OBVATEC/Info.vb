@@ -15,13 +15,10 @@ Public Class Info
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Shared Function Get_DLL_Version() As String
-        Dim Str_DLL_Version As String
-
         ' Returns the version of this library's assembly, not the version of the host application.
         Dim stAssName As AssemblyName = Assembly.GetExecutingAssembly.GetName
-        Str_DLL_Version = stAssName.Version.ToString
 
-        Return Str_DLL_Version
+        Return stAssName.Version.ToString
     End Function
 
     ''' <summary>
@@ -30,12 +27,9 @@ Public Class Info
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Shared Function Get_Windows_Version() As String
-        Dim Str_Windows_Version As String
         Dim objCI As New Microsoft.VisualBasic.Devices.ComputerInfo
 
-        Str_Windows_Version = objCI.OSFullName
-
-        Return Str_Windows_Version
+        Return objCI.OSFullName
     End Function
 
     ''' <summary>
@@ -44,12 +38,9 @@ Public Class Info
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Shared Function Get_OS_Version() As String
-        Dim Str_OS_Version As String
         Dim objCI As New Microsoft.VisualBasic.Devices.ComputerInfo
 
-        Str_OS_Version = objCI.OSVersion
-
-        Return Str_OS_Version
+        Return objCI.OSVersion
     End Function
 
     ''' <summary>
@@ -58,14 +49,11 @@ Public Class Info
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Shared Function Get_RAM() As String
-        Dim Str_RAM_Version As String
         Dim objCI As New Microsoft.VisualBasic.Devices.ComputerInfo
 
         ' Bytes divided by 2^30, rounded to whole GB, with ",00" appended as literal text.
         ' Example: 12,884,901,888 bytes gives "12,00 GB".
-        Str_RAM_Version = (objCI.TotalPhysicalMemory / 1073741824).ToString("0") & ",00 GB"
-
-        Return Str_RAM_Version
+        Return (objCI.TotalPhysicalMemory / 1073741824).ToString("0") & ",00 GB"
     End Function
 
     ''' <summary>

@@ -117,11 +117,8 @@ Public Class MC_Info
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Shared Function SPP_Hardware_Frequency(ByVal int_Frequency As Integer) As String
-        Dim Str_Hardware_Frequency As String
-
         ' Example: 16 gives "16 MHz".
-        Str_Hardware_Frequency = CStr(int_Frequency) & " MHz"
-        Return Str_Hardware_Frequency
+        Return CStr(int_Frequency) & " MHz"
     End Function
 
     ''' <summary>
