@@ -81,19 +81,19 @@ Public Class Date_Time
     ''' <returns>Array with Spring, Summer, Herbst, Winter</returns>
     Public Shared Function Get_Jahreszeit_Anfang(int_Jahr As Integer) As Array
 
-        ' int_Year is always 2000. Each season is the base value plus (year - 2000) * 365.24 days
+        ' int_Basisjahr is always 2000. Each season is the base value plus (year - 2000) * 365.24 days
         ' plus a fixed offset. 0.0416... is 1/24 day (one hour) and 0.0833... is two hours.
-        Dim int_Year As Integer = DateSerial(2000, 3, 20).Year
-        Dim Date_Frühling As Date = Date.FromOADate(36605.319 + ((int_Jahr - int_Year) * 365.24) + 0.041666666666666664).Date
+        Dim int_Basisjahr As Integer = DateSerial(2000, 3, 20).Year
+        Dim Date_Frühling As Date = Date.FromOADate(36605.319 + ((int_Jahr - int_Basisjahr) * 365.24) + 0.041666666666666664).Date
         ' ShortDate follows the current culture, so the text is not always dd.mm.yyyy.
         Dim str_Frühling As String = FormatDateTime(Date_Frühling, DateFormat.ShortDate)
         ' CInt rounds half to even, so the small correction changes in steps of 12 years from
         ' 2000.
-        Dim Date_Sommer As Date = Date.FromOADate(36605.319 + ((int_Jahr - int_Year) * 365.24) + 92.76 + 0.083333333333333329 + (CInt((int_Jahr - int_Year) / 12) * 0.1)).Date
+        Dim Date_Sommer As Date = Date.FromOADate(36605.319 + ((int_Jahr - int_Basisjahr) * 365.24) + 92.76 + 0.083333333333333329 + (CInt((int_Jahr - int_Basisjahr) / 12) * 0.1)).Date
         Dim str_Sommer As String = FormatDateTime(Date_Sommer, DateFormat.ShortDate)
-        Dim Date_Herbst As Date = Date.FromOADate(36605.319 + ((int_Jahr - int_Year) * 365.24) + 186.41 + 0.083333333333333329 + (CInt((int_Jahr - int_Year) / 12) * 0.02)).Date
+        Dim Date_Herbst As Date = Date.FromOADate(36605.319 + ((int_Jahr - int_Basisjahr) * 365.24) + 186.41 + 0.083333333333333329 + (CInt((int_Jahr - int_Basisjahr) / 12) * 0.02)).Date
         Dim str_Herbst As String = FormatDateTime(Date_Herbst, DateFormat.ShortDate)
-        Dim Date_Winter As Date = Date.FromOADate(36605.319 + ((int_Jahr - int_Year) * 365.24) + 276.26 + 0.041666666666666664 + (CInt((int_Jahr - int_Year) / 12) * 0.2)).Date
+        Dim Date_Winter As Date = Date.FromOADate(36605.319 + ((int_Jahr - int_Basisjahr) * 365.24) + 276.26 + 0.041666666666666664 + (CInt((int_Jahr - int_Basisjahr) / 12) * 0.2)).Date
         Dim str_Winter As String = FormatDateTime(Date_Winter, DateFormat.ShortDate)
         Return {str_Frühling, str_Sommer, str_Herbst, str_Winter}
 

@@ -83,7 +83,7 @@ Public Class SPP3
         Dim receive As Byte() = New Byte(255) {}
         Try
             clientSocket.Connect(remoteEndPoint)
-        Catch ert As SocketException
+        Catch ex As SocketException
             MsgBox("Der Server " & PIPAddress & ":" & PPort & " ist nicht erreichbar. " & vbCrLf & "Der Vorgang wird abgebrochen.", MsgBoxStyle.Critical, "Fehler Netzwerkverbindung")
             clientSocket.Close()
             Return "Error"
@@ -109,7 +109,6 @@ Public Class SPP3
 
                 Loop While read = 256
                 Rohdaten = incomingMessage
-                incomingMessage = ""
                 clientSocket.Disconnect(False)
             End If
         Catch ex As Exception

@@ -85,7 +85,7 @@ Public Class Serial_Port
             SP_COM.ReceivedBytesThreshold = int_Received_Bytes
             ' -1 is SerialPort.InfiniteTimeout, so reads block until data arrives. This replaces
             ' the 500 ms set above.
-            SP_COM.ReadTimeout = -1
+            SP_COM.ReadTimeout = SerialPort.InfiniteTimeout
             SP_COM.Open()
         Catch ex As Exception
             MsgBox("Die Schnittstelle ist bereits geöffnet, oder es liegt ein Fehler vor!", MsgBoxStyle.Exclamation, "Schnittstellenfehler")
@@ -178,8 +178,6 @@ Public Class Serial_Port
     ''' <remarks></remarks>
     Private Sub SP_COM_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SP_COM.DataReceived
         Dim Str_RX As String = Nothing
-        ' Str_Temp_Buff only holds a second reference to SP_COM and is never read.
-        Dim Str_Temp_Buff = SP_COM
 
         Try
             ' Receive data from the serial port
@@ -193,7 +191,6 @@ Public Class Serial_Port
             SP_COM.DiscardInBuffer()
             SP_COM.DiscardOutBuffer()
         End Try
-        Str_Temp_Buff = Nothing
     End Sub
 
     ''' <summary>
@@ -203,8 +200,6 @@ Public Class Serial_Port
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub SP_COM_ErrorReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialErrorReceivedEventArgs) Handles SP_COM.ErrorReceived
-        Dim Str_Temp_Buff = SP_COM
-
         Try
             ' Any serial error, such as framing, parity or overrun, closes the port. Callers see
             ' this only through COM_PORT_Check returning 0.
@@ -217,7 +212,6 @@ Public Class Serial_Port
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Fehler an der Schnittstelle!")
         End Try
-        Str_Temp_Buff = Nothing
     End Sub
 
     ''' <summary>
@@ -364,7 +358,7 @@ Public Class Serial_Port
         Dim STAR As Byte = 42               ' *
         Dim SIGN_B As Byte = 66             ' B
 
-        Dim BIT_ZERO As Byte = 0
+        Dim SIGN_ADR As Byte = 0
 
         Const LETTER_A As Byte = 65         ' A
         Const LETTER_B As Byte = 66         ' B
@@ -395,41 +389,41 @@ Public Class Serial_Port
             ' or an empty string, leaves byte 0 in the frame.
             Select Case str_TQS3_ADR
                 Case Is = "1"
-                    BIT_ZERO = SIGN_ONE
+                    SIGN_ADR = SIGN_ONE
                 Case Is = "2"
-                    BIT_ZERO = SIGN_TWO
+                    SIGN_ADR = SIGN_TWO
                 Case Is = "3"
-                    BIT_ZERO = SIGN_THREE
+                    SIGN_ADR = SIGN_THREE
                 Case Is = "4"
-                    BIT_ZERO = SIGN_FOUR
+                    SIGN_ADR = SIGN_FOUR
                 Case Is = "5"
-                    BIT_ZERO = SIGN_FIVE
+                    SIGN_ADR = SIGN_FIVE
                 Case Is = "6"
-                    BIT_ZERO = SIGN_SIX
+                    SIGN_ADR = SIGN_SIX
                 Case Is = "7"
-                    BIT_ZERO = SIGN_SEVEN
+                    SIGN_ADR = SIGN_SEVEN
                 Case Is = "8"
-                    BIT_ZERO = SIGN_EIGHT
+                    SIGN_ADR = SIGN_EIGHT
                 Case Is = "9"
-                    BIT_ZERO = SIGN_NINE
+                    SIGN_ADR = SIGN_NINE
                 Case Is = "A"
-                    BIT_ZERO = LETTER_A
+                    SIGN_ADR = LETTER_A
                 Case Is = "B"
-                    BIT_ZERO = LETTER_B
+                    SIGN_ADR = LETTER_B
                 Case Is = "C"
-                    BIT_ZERO = LETTER_C
+                    SIGN_ADR = LETTER_C
                 Case Is = "D"
-                    BIT_ZERO = LETTER_D
+                    SIGN_ADR = LETTER_D
                 Case Is = "E"
-                    BIT_ZERO = LETTER_E
+                    SIGN_ADR = LETTER_E
                 Case Is = "F"
-                    BIT_ZERO = LETTER_F
+                    SIGN_ADR = LETTER_F
                 Case Is = "G"
-                    BIT_ZERO = LETTER_G
+                    SIGN_ADR = LETTER_G
             End Select
 
             ' For address "3" the 6 bytes are "*B3TR" followed by CR.
-            Dim btWrite() As Byte = {STAR, SIGN_B, BIT_ZERO, SIGN_T, SIGN_R, CR}
+            Dim btWrite() As Byte = {STAR, SIGN_B, SIGN_ADR, SIGN_T, SIGN_R, CR}
             SP_COM.Write(btWrite, 0, btWrite.Length)
 
         End If

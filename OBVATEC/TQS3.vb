@@ -79,7 +79,7 @@ Public Class TQS3
         Try
             sender.Connect(remoteEP)
         Catch ex As SocketException
-            MsgBox("Der Server " & PIPAddress & ":" & PPort & " ist nicht erreichbar. " & vbCrLf & "Der Vorgang wird abgebrochen.", 16, "Fehler Netzwerkverbindung")
+            MsgBox("Der Server " & PIPAddress & ":" & PPort & " ist nicht erreichbar. " & vbCrLf & "Der Vorgang wird abgebrochen.", MsgBoxStyle.Critical, "Fehler Netzwerkverbindung")
             sender.Close()
             Return "Error"
         End Try
@@ -105,13 +105,12 @@ Public Class TQS3
                 Loop While bytes = 256
 
                 strErgebnis = response1
-                response1 = ""
 
                 sender.Disconnect(False)
             End If
 
         Catch ex As Exception
-            MsgBox("Der Server " & PIPAddress & ":" & PPort & " ist nicht erreichbar. " & vbCrLf & "Der Vorgang wird abgebrochen.", 16, "Fehler Netzwerkverbindung")
+            MsgBox("Der Server " & PIPAddress & ":" & PPort & " ist nicht erreichbar. " & vbCrLf & "Der Vorgang wird abgebrochen.", MsgBoxStyle.Critical, "Fehler Netzwerkverbindung")
             Return "Error"
         Finally
             sender.Close()
@@ -144,20 +143,19 @@ Public Class TQS3
     ''' Adress Eintrag von TQS3 auslesen 
     ''' </summary>
     Public Shared Function TQS3_Adresse_Auslesen(str_Rohdaten As String) As String
-        Dim senha As String = Mid(str_Rohdaten, 3, 1)
-        Return senha
+        Return Mid(str_Rohdaten, 3, 1)
     End Function
 
     Public Shared Function TQS3_Temperatur_Auslesen(str_Rohdaten As String, bl_Unit As Integer) As String
-        Dim senha As String = Nothing
+        Dim str_Temperatur As String = Nothing
         Select Case bl_Unit
             Case 0
-                senha = Mid(str_Rohdaten, 5, 6)
+                str_Temperatur = Mid(str_Rohdaten, 5, 6)
             Case 1
-                senha = Mid(str_Rohdaten, 5, 6) & " °C"
+                str_Temperatur = Mid(str_Rohdaten, 5, 6) & " °C"
 
         End Select
 
-        Return senha
+        Return str_Temperatur
     End Function
 End Class
