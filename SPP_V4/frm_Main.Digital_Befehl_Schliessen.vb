@@ -6,12 +6,9 @@ Imports sev.Command
 Partial Public Class frm_Main
     Inherits System.Windows.Forms.Form
 
-#Region "Declarations 05 MC_Info"
-#End Region
-
     'Wird vom Windows Form-Designer benötigt.
 
-#Region "05 MC_Info"
+#Region "Digital-Befehl aufbauen, ADR und SVR übernehmen."
 
     Private Sub Fn_Digital_CMD_Init()
         ' Only "Lesen" (001) and "Schreiben" (000) are handled; any other text leaves the previous

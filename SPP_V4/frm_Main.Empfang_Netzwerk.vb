@@ -195,7 +195,7 @@ Partial Public Class frm_Main
         End If
     End Sub
 
-    Private Sub cmd_Open_Click(sender As Object, e As EventArgs) Handles cmd_Prot_Open.Click
+    Private Sub cmd_Prot_Open_Click(sender As Object, e As EventArgs) Handles cmd_Prot_Open.Click
 
         ' The log is expected in the LOG folder under the program directory. It is opened with the
         ' program Windows associates with .log files.

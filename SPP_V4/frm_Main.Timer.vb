@@ -30,14 +30,14 @@ Partial Public Class frm_Main
         ' This refresh runs before the Select Case, so when chk_Uhrzeit is checked, steps 80 and
         ' 81 send the time and date read in this same tick.
         If chk_Uhrzeit.Checked = True Then
-            ' Each value goes through a string into a Decimal Value. A NumericUpDown throws
+            ' Each value is converted implicitly to the Decimal Value. A NumericUpDown throws
             ' ArgumentOutOfRangeException when the value lies outside its Minimum and Maximum, so
             ' the control ranges must cover every possible clock value.
-            nud_Stunden.Value = Now.Hour.ToString
-            nud_Minuten.Value = Now.Minute.ToString
-            nud_Sekunden.Value = Now.Second.ToString
-            nud_Tag.Value = Now.Day.ToString
-            nud_Monat.Value = Now.Month.ToString
+            nud_Stunden.Value = Now.Hour
+            nud_Minuten.Value = Now.Minute
+            nud_Sekunden.Value = Now.Second
+            nud_Tag.Value = Now.Day
+            nud_Monat.Value = Now.Month
             ' The year is reduced to two digits, e.g. 2025 becomes "25", which sets the control to
             ' 25.
             nud_Jahr.Value = Now.ToString("yy")

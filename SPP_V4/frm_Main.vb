@@ -8,7 +8,6 @@ Partial Public Class frm_Main
     ''' NullReferenceException until a value has been assigned.
     ''' </summary>
     Private str_Receive As String
-    Private str_Temp As String
 
     Private str_MAC0 As String
     Private str_MAC1 As String
