@@ -83,7 +83,7 @@ Public Class Serial_Port
 
             ' Open serial port
             SP_COM.ReceivedBytesThreshold = int_Received_Bytes
-            ' -1 is SerialPort.InfiniteTimeout, so reads block until data arrives. This replaces
+            ' With SerialPort.InfiniteTimeout, reads block until data arrives. This replaces
             ' the 500 ms set above.
             SP_COM.ReadTimeout = SerialPort.InfiniteTimeout
             SP_COM.Open()
