@@ -1,5 +1,4 @@
 Partial Class frm_Main
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents lbl_Hex_Out As System.Windows.Forms.Label
     Friend WithEvents txt_P7_Hex_Out As System.Windows.Forms.TextBox

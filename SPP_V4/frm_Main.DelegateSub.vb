@@ -1,5 +1,4 @@
 Partial Class frm_Main
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Any Sub without parameters matches this signature, so it can be wrapped and passed to

@@ -1,5 +1,4 @@
 Partial Class frm_Main
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents sts_Main As System.Windows.Forms.StatusStrip
     Friend WithEvents sts_Datum As System.Windows.Forms.ToolStripStatusLabel

@@ -4,7 +4,6 @@ Imports System.ComponentModel
 Imports sev.Command
 
 Partial Public Class frm_Main
-    Inherits System.Windows.Forms.Form
 
     'Wird vom Windows Form-Designer benötigt.
 

@@ -1,7 +1,6 @@
 Imports System.IO.Ports
 Imports OBVATEC
 Partial Public Class frm_Main
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Reset is Art 255 with every parameter and RW set to zero. Unlike the other commands, this

@@ -7,7 +7,6 @@ Imports System.Net.NetworkInformation
 Imports System.Net
 
 Partial Public Class frm_Main
-    Inherits System.Windows.Forms.Form
 
     ' str_MAC0 to str_MAC5 keep the last MAC bytes received, as hex text. dbl_Spannung is passed
     ' to ADC2Volt with each analog reading.

@@ -1,5 +1,4 @@
 Partial Class frm_Main
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents txt_SVR2 As TextBox
     Friend WithEvents txt_SVR3 As TextBox

@@ -1,5 +1,4 @@
 Partial Class frm_Main
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents lbl_Prot As Label
     Friend WithEvents lbl_Firmware As Label

@@ -3,7 +3,6 @@ Imports AudioLibrary
 Imports System.Resources
 
 Partial Public Class frm_Main
-    Inherits Form
 
     Private Sub COM_PORT_Close()
         ' Controls only change when closing actually succeeded; after a failed close the form

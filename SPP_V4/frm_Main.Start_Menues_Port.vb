@@ -2,7 +2,6 @@ Imports System.IO.Ports
 Imports OBVATEC
 
 Partial Public Class frm_Main
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' This delegate is what Invoke uses to move received data from the serial event onto the UI

@@ -1,5 +1,4 @@
 Partial Public Class frm_Main
-    Inherits Form
 
 #Region "Temperatur-Kanal aus ComboBox abrufen."
     Private Sub Fn_Temperatur_Lesen()

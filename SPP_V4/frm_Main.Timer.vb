@@ -3,7 +3,6 @@ Imports sev.Command
 Imports System.IO.Ports
 Imports OBVATEC
 Partial Public Class frm_Main
-    Inherits System.Windows.Forms.Form
 
     Private Sub tmr_Uhrzeit_Tick(sender As Object, e As EventArgs) Handles tmr_Uhrzeit.Tick
 
